@@ -395,7 +395,8 @@ Public Class frmMain
             myHttpWebResponse = CType(wrGETURL.GetResponse(), Net.HttpWebResponse)
             myStream = myHttpWebResponse.GetResponseStream()
 
-            Return System.Drawing.Image.FromStream(myStream)
+            ImageFromWeb = New Bitmap(System.Drawing.Image.FromStream(myStream))
+            myHttpWebResponse.Close()
         Catch ex As Exception
             Return Nothing
         End Try
