@@ -1,0 +1,28 @@
+Public Class LogoTest
+    Implements IDisposable
+
+    <Fact>
+    Public Sub OhneLogoZeigtVerbindungsfehlerUndTimerHoltEsNach()
+        LegeZugang(1, "127.0.0.1:1")  'Webhost nicht erreichbar, die Seriennummernliste schon
+        Starte(Sub(f)
+                   Assert.Equal(Farbe(EasyUp.My.Resources.ConnectionError), Farbe(f.Panel2.BackgroundImage))
+                   Assert.True(f.Timer1.Enabled)
+                   Assert.False(f.cmdOpen.Enabled)
+
+                   SetzeFeld(f, "URL", "127.0.0.1")  'Webhost wieder erreichbar
+                   Dim Ende As Date = Now.AddSeconds(10)
+                   Do While f.Timer1.Enabled And Now < Ende
+                       Application.DoEvents()
+                       Threading.Thread.Sleep(50)
+                   Loop
+
+                   Assert.Equal(AnbieterLogo(), Farbe(f.Panel2.BackgroundImage))
+                   Assert.False(f.Timer1.Enabled)
+                   Assert.True(f.cmdOpen.Enabled)
+               End Sub)
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        IO.File.Delete(Zugang)
+    End Sub
+End Class
