@@ -241,7 +241,7 @@ Public Class frmMain
                     Me.FTPHost &= "/"
                     Me.FTPUser = Me.UserName & "@" & Me.URL
                 End If
-                Me.uploadFTP(Me.OpenFileD.FileName, Me.FTPHost & Me.ZielOrdner & My.Settings.KdNr & "_" & FZ.Name, Me.UserName, Me.Passwd, FZ.Length)
+                Me.uploadFTP(Me.OpenFileD.FileName, Me.FTPHost & Me.ZielOrdner & My.Settings.KdNr & "_" & FZ.Name, Me.FTPUser, Me.Passwd, FZ.Length)
             End If
         Catch ex As Exception
         End Try
