@@ -5,6 +5,7 @@ Module Hilfen
     'Zugangsdaten liegen dort, wo "Zugangsdaten einlesen" sie ablegt: neben dem Programm
     Public ReadOnly Zugang As String = IO.Path.Combine(Application.StartupPath, "easyup.euk")
     Public ReadOnly Stubs As String = IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "stubs")
+    Public ReadOnly FTPOrdner As String = If(Environment.GetEnvironmentVariable("EASYUP_FTP"), "/tmp/easyup-ftp")
 
     'Legt die Beispiel-Zugangsdaten aus stubs/ neben das Programm; Zeile(n) = Klartext ersetzt die Zeile n
     Public Sub LegeZugang(Optional ByVal Zeile As Integer = -1, Optional ByVal Klartext As String = "")
