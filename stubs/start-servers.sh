@@ -1,11 +1,11 @@
 #!/usr/bin/env bash
 # Starts the provider's hosts on this machine, in the background, and returns once all three listen:
 # the web host (customer list, logo, serial-number list) on 127.0.0.1:80, the FTP server on
-# 127.0.0.1:21 (user and password of stubs/easyup.euk, files in $EASYUP_FTP) and the FTP proxy on
+# 127.0.0.1:21 (user and password of stubs/easyup.euk, files in /tmp/easyup-ftp) and the FTP proxy on
 # 127.0.0.1:2121. Ports 80 and 21 need root.
 set -euo pipefail
 stubs=$(cd "$(dirname "$0")" && pwd)
-ftp=${EASYUP_FTP:-/tmp/easyup-ftp}
+ftp=/tmp/easyup-ftp
 mkdir -p "$ftp/upload"
 
 nohup python3 -m http.server 80 --bind 127.0.0.1 --directory "$stubs/www" >/tmp/easyup-www.log 2>&1 &

@@ -5,17 +5,17 @@ Module Hilfen
     'Zugangsdaten liegen dort, wo "Zugangsdaten einlesen" sie ablegt: neben dem Programm
     Public ReadOnly Zugang As String = IO.Path.Combine(Application.StartupPath, "easyup.euk")
     Public ReadOnly Stubs As String = IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "stubs")
-    Public ReadOnly FTPOrdner As String = If(Environment.GetEnvironmentVariable("EASYUP_FTP"), "/tmp/easyup-ftp")
+    Public Const FTPOrdner As String = "/tmp/easyup-ftp"  'Ordner des FTP-Servers (stubs/start-servers.sh)
 
-    'Legt die Beispiel-Zugangsdaten aus stubs/ neben das Programm; Zeile(n) = Klartext ersetzt die Zeile n
+    'Legt die Beispiel-Zugangsdaten aus stubs/ neben das Programm; mit Zeile steht dort Klartext, im Format der Datei
     Public Sub LegeZugang(Optional ByVal Zeile As Integer = -1, Optional ByVal Klartext As String = "")
         Dim Zeilen As String() = IO.File.ReadAllLines(IO.Path.Combine(Stubs, "easyup.euk"))
         If Zeile >= 0 Then Zeilen(Zeile) = String.Concat(Text.Encoding.ASCII.GetBytes(Klartext).Select(Function(b) ChrW(64 + b \ 16) & ChrW(64 + b Mod 16)))
         IO.File.WriteAllLines(Zugang, Zeilen)
     End Sub
 
-    'frmMain so erzeugen und zeigen, wie das Programm es tut, den Test damit ausführen und das Fenster
-    'im selben Thread wieder verwerfen (Mono wartet sonst beim Verwerfen auf den Thread, der es erzeugt hat)
+    'frmMain so erzeugen und zeigen, wie das Programm es tut, den Test damit ausführen und Fenster und
+    'Zugangsdaten auch dann verwerfen, wenn der Test scheitert: der nächste Test beginnt neu
     Public Sub Starte(ByVal Test As Action(Of frmMain))
         Dim f As frmMain = EasyUp.My.MyProject.Forms.frmMain
         Try
@@ -24,6 +24,7 @@ Module Hilfen
             Test(f)
         Finally
             f.Dispose()
+            IO.File.Delete(Zugang)
         End Try
     End Sub
 

@@ -1,6 +1,4 @@
 Public Class KundeTest
-    Implements IDisposable
-
     'Kunden-Nr. eingeben und das Feld verlassen, wie ein Benutzer
     Private Function Pruefe(ByVal f As frmMain, ByVal Lizenzen As Short, ByVal KdNr As String) As Color
         SetzeFeld(f, "Lizenzen", Lizenzen)
@@ -23,9 +21,5 @@ Public Class KundeTest
                    Assert.Equal(KundenError, Pruefe(f, 3, "10004"))  'steht hinter den ersten 3 Zeilen
                    Assert.Equal(KundenError, Pruefe(f, -1, "10001"))  'Seriennummer abgelehnt
                End Sub)
-    End Sub
-
-    Public Sub Dispose() Implements IDisposable.Dispose
-        IO.File.Delete(Zugang)
     End Sub
 End Class

@@ -1,6 +1,4 @@
 Public Class LogoTest
-    Implements IDisposable
-
     <Fact>
     Public Sub OhneLogoZeigtVerbindungsfehlerUndTimerHoltEsNach()
         LegeZugang(1, "127.0.0.1:1")  'Webhost nicht erreichbar, die Seriennummernliste schon
@@ -20,9 +18,5 @@ Public Class LogoTest
                    Assert.False(f.Timer1.Enabled)
                    Assert.True(f.cmdOpen.Enabled)
                End Sub)
-    End Sub
-
-    Public Sub Dispose() Implements IDisposable.Dispose
-        IO.File.Delete(Zugang)
     End Sub
 End Class

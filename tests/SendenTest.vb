@@ -62,7 +62,6 @@ Public Class SendenTest
     End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose
-        IO.File.Delete(Zugang)
         IO.File.Delete(Datei)
     End Sub
 End Class

@@ -1,6 +1,4 @@
 Public Class StartTest
-    Implements IDisposable
-
     <Fact>
     Public Sub OhneZugangsdatenZeigtFehlerUndSperrtEingaben()
         IO.File.Delete(Zugang)
@@ -10,9 +8,5 @@ Public Class StartTest
                    Assert.False(f.KdNr.Enabled)
                    Assert.False(f.cmdOpen.Enabled)
                End Sub)
-    End Sub
-
-    Public Sub Dispose() Implements IDisposable.Dispose
-        IO.File.Delete(Zugang)
     End Sub
 End Class

@@ -1,6 +1,4 @@
 Public Class ZugangTest
-    Implements IDisposable
-
     <Fact>
     Public Sub BeispielZugangsdatenSetzenLinksLogoUndGebenEingabenFrei()
         LegeZugang()
@@ -24,9 +22,5 @@ Public Class ZugangTest
                    Assert.Equal(Farbe(EasyUp.My.Resources.ZugangsError), Farbe(f.Panel2.BackgroundImage))
                    Assert.False(f.KdNr.Enabled)
                End Sub)
-    End Sub
-
-    Public Sub Dispose() Implements IDisposable.Dispose
-        IO.File.Delete(Zugang)
     End Sub
 End Class
