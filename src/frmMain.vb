@@ -387,7 +387,7 @@ Public Class frmMain
     End Sub
 
     Private Function ImageFromWeb(ByVal imgUrl As String) As Drawing.Image
-        Dim myHttpWebResponse As Net.HttpWebResponse
+        Dim myHttpWebResponse As Net.HttpWebResponse = Nothing
         Dim myStream As IO.Stream
 
         Try
@@ -395,10 +395,11 @@ Public Class frmMain
             myHttpWebResponse = CType(wrGETURL.GetResponse(), Net.HttpWebResponse)
             myStream = myHttpWebResponse.GetResponseStream()
 
-            ImageFromWeb = New Bitmap(System.Drawing.Image.FromStream(myStream))
-            myHttpWebResponse.Close()
+            Return New Bitmap(System.Drawing.Image.FromStream(myStream))
         Catch ex As Exception
             Return Nothing
+        Finally
+            If Not myHttpWebResponse Is Nothing Then myHttpWebResponse.Close()
         End Try
     End Function
 

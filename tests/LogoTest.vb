@@ -19,4 +19,20 @@ Public Class LogoTest
                    Assert.True(f.cmdOpen.Enabled)
                End Sub)
     End Sub
+
+    <Fact>
+    Public Sub LogoOhneBildGibtVerbindungFrei()
+        LegeZugang(5, "/easyup/kunden.txt?/")  'statt des Logos kommt die Kundenliste: kein Bild
+        Starte(Sub(f)
+                   Dim Tick As Reflection.MethodInfo = GetType(frmMain).GetMethod("Timer1_Tick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
+                   For Versuch = 1 To 2
+                       Tick.Invoke(f, {Nothing, Nothing})
+                   Next
+                   Assert.Equal(Farbe(EasyUp.My.Resources.ConnectionError), Farbe(f.Panel2.BackgroundImage))
+
+                   SetzeFeld(f, "KdDaten", "/easyup/kunden.txt")  'Logo wieder da: blieben die Antworten offen, wartete dieser Abruf
+                   Tick.Invoke(f, {Nothing, Nothing})
+                   Assert.Equal(AnbieterLogo(), Farbe(f.Panel2.BackgroundImage))
+               End Sub)
+    End Sub
 End Class
