@@ -10,8 +10,6 @@ Public Class frmConfig
     End Sub
 
     Private Sub cmdOK_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdOK.Click
-        Me.DialogResult = Windows.Forms.DialogResult.OK
-
         Try
             My.Settings.Proxy = txtProxy.Text
             ' Empty or non-numeric text stores 0; a number outside Integer range makes CInt throw
@@ -23,6 +21,7 @@ Public Class frmConfig
             End If
 
             My.Settings.Passiv = chkPassiv.Checked
+            Me.DialogResult = Windows.Forms.DialogResult.OK
             Me.Close()
         Catch ex As Exception
             MessageBox.Show(ex.Message)
