@@ -365,11 +365,12 @@ Public Class frmMain
             reqFTP = CType(Net.WebRequest.Create(URL), Net.FtpWebRequest)
             reqFTP.Credentials = New Net.NetworkCredential(bk, pw)
             reqFTP.Method = Net.WebRequestMethods.Ftp.DeleteFile
-            respFTP = CType(reqFTP.GetResponse(), Net.FtpWebResponse)
 
             reqFTP.Timeout = Threading.Timeout.Infinite
             reqFTP.Proxy = Nothing
             reqFTP.UseBinary = True
+            respFTP = CType(reqFTP.GetResponse(), Net.FtpWebResponse)
+            respFTP.Close()
         Catch ex As Exception
         End Try
     End Sub
