@@ -244,6 +244,7 @@ Public Class frmMain
                 Me.uploadFTP(Me.OpenFileD.FileName, Me.FTPHost & Me.ZielOrdner & My.Settings.KdNr & "_" & FZ.Name, Me.FTPUser, Me.Passwd, FZ.Length)
             End If
         Catch ex As Exception
+            MessageBox.Show(ex.Message, Me.UploadBox.Tag.ToString, MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
     End Function
 
