@@ -320,7 +320,7 @@ Public Class frmMain
                     Me.Fortschritt.Value = Me.Fortschritt.Maximum
                 End If
                 Me.Status.Text = Format(Me.Fortschritt.Value / Me.Fortschritt.Maximum, "0 %").ToString
-                Me.Text = Me.Status.Text & " - EasyUp 0.95 (Beta)"
+                Me.Text = Me.Status.Text & " - " & Me.PrgTitel
                 My.Application.DoEvents()
             Loop
 
