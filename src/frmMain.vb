@@ -293,7 +293,7 @@ Public Class frmMain
             RS = reqFTP.GetRequestStream()
 
             ' Buffer for the data to upload
-            Dim arrByte(2048 * 1) As Byte
+            Dim arrByte(2048) As Byte
             Dim BytesRead As Integer = 0
 
             'Fortschrittsanzeige initialisieren
@@ -319,7 +319,7 @@ Public Class frmMain
                 Else
                     Me.Fortschritt.Value = Me.Fortschritt.Maximum
                 End If
-                Me.Status.Text = Format(Me.Fortschritt.Value / Me.Fortschritt.Maximum, "0 %").ToString
+                Me.Status.Text = Format(Me.Fortschritt.Value / Me.Fortschritt.Maximum, "0 %")
                 Me.Text = Me.Status.Text & " - " & Me.PrgTitel
                 My.Application.DoEvents()
             Loop
